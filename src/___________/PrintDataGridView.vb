@@ -108,8 +108,7 @@ Public Class PrintDataGridView
                     eValue.Graphics.DrawString(currentCell.Text, currentCell.Font, fillBackBrush, New System.Drawing.Point(PoX, PoY), fullGridFormat)
                 End Using
 
-                ' Example: a column 100 wide moves the next cell's x by 82.
-                _cellWidth = currentCell.Width - 18
+                _cellWidth = currentCell.Width
                 _cellHeight = currentCell.Height
                 _cellPaintIndex = currentCell.RowIndex
                 _currentDataGridViewCellIndex += 1
