@@ -20,7 +20,8 @@ Public Class PrintDataGridViewTests
                                            Dim x As Integer = e.MarginBounds.Left, y As Integer = e.MarginBounds.Top
                                            PrintDataGridView.Print(grid, True, e, x, y)
                                        End Sub
-        CloseNewForms(Sub() document.Print())
+        ' The page setup dialog opens once for the job, not once a page.
+        Assert.Equal(1, CloseNewForms(Sub() document.Print()))
         Assert.Equal(2, pages)
 
         ' The header row on the first page: one orange run per visible column, as wide as it.

@@ -39,18 +39,20 @@ Module TestHelpers
         Return CType(Find(Of AxgrdesLib.AxGRDesigner)(form, "AxGRDesigner1").Controls(0), TextBox)
     End Function
 
-    ''' <summary>Runs action while a timer closes every form it opens (message boxes, dialogs).</summary>
-    Sub CloseNewForms(ByVal action As Action)
+    ''' <summary>Runs action while a timer closes every form it opens (message boxes, dialogs); returns how many.</summary>
+    Function CloseNewForms(ByVal action As Action) As Integer
         Dim before As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
+        Dim closed As New HashSet(Of Form)
         Using timer As New Timer With {.Interval = 300}
             AddHandler timer.Tick, Sub()
                                        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                           If Not before.Contains(f) Then f.Close()
+                                           If Not before.Contains(f) Then f.Close() : closed.Add(f)
                                        Next
                                    End Sub
             timer.Start()
             action()
         End Using
-    End Sub
+        Return closed.Count
+    End Function
 
 End Module

@@ -30,9 +30,12 @@ Public Class PrintDataGridView
         Dim fullGridFormat As New StringFormat()
         fullGridFormat.Alignment = StringAlignment.Near
 
-        _pageSetupDialog = New PageSetupDialog()
-        _pageSetupDialog.PageSettings = eValue.PageSettings
-        _pageSetupDialog.ShowDialog()
+        If _firstGridPage Then
+            _pageSetupDialog = New PageSetupDialog()
+            _pageSetupDialog.PageSettings = eValue.PageSettings
+            _pageSetupDialog.ShowDialog()
+            _pageSetupDialog.Dispose()
+        End If
 
         Try
             Dim currentCell As PrintCell
@@ -224,6 +227,7 @@ Public Class PrintDataGridView
     ''' Defaults stay where the grid sets nothing, so headings print black.
     ''' </summary>
     Private Class PrintCell
+        Private Shared ReadOnly _defaultFont As New System.Drawing.Font("", 9, FontStyle.Regular, GraphicsUnit.Point, 134)
         Private _text As String = ""
         Private _rowIndex As Integer = -1
         Private _columnIndex As Integer = -1
@@ -234,7 +238,7 @@ Public Class PrintDataGridView
         Private _font As Font
 
         Public Sub New()
-            _font = New System.Drawing.Font("", 9, FontStyle.Regular, GraphicsUnit.Point, 134)
+            _font = _defaultFont
         End Sub
 
         Property [Font]() As Font
