@@ -14,12 +14,12 @@ Public Class PrintDataGridView
     Private Shared _pageSetupDialog As PageSetupDialog = Nothing
     Private Shared _currentDataGridViewCellIndex As Integer = 0
     Private Shared _firstGridPage As Boolean = True
-    Private Shared _continuee As Boolean = True
-    Private Shared _cellFrom As Integer = 0
-    Private Shared _cellTo As Integer = 0
+    Private Shared _continueAtMargin As Boolean = True
+    Private Shared _startX As Integer = 0
+    Private Shared _startY As Integer = 0
     Private Shared _cellWidth As Integer = 0
     Private Shared _cellHeight As Integer = 0
-    Private Shared _cellPaintIndex As Integer = 0
+    Private Shared _lastRowIndex As Integer = 0
 
     ''' <summary>
     ''' Call once per PrintPage event until HasMorePages is False. PoX and PoY give the table's
@@ -57,24 +57,26 @@ Public Class PrintDataGridView
                 ' Starting right of the left margin sends later pages to the margin corner;
                 ' otherwise they reuse the first page's start point.
                 If PoX > eValue.MarginBounds.Left Then
-                    PrintDataGridView._continuee = True
+                    _continueAtMargin = True
                 Else
-                    PrintDataGridView._continuee = False
+                    _continueAtMargin = False
                 End If
-                _cellFrom = PoX
-                _cellTo = PoY
-                _cellPaintIndex = 0
+                _startX = PoX
+                _startY = PoY
+                _lastRowIndex = 0
                 _cellWidth = 0
                 _cellHeight = 0
             End If
 
             If _currentDataGridViewCellIndex <> 0 Then
-                If PrintDataGridView._continuee = True Then
-                    PoX = InlineAssignHelper(_cellFrom, eValue.MarginBounds.Left)
-                    PoY = InlineAssignHelper(_cellTo, eValue.MarginBounds.Top)
+                If _continueAtMargin Then
+                    _startX = eValue.MarginBounds.Left
+                    _startY = eValue.MarginBounds.Top
+                    PoX = _startX
+                    PoY = _startY
                 Else
-                    PoX = _cellFrom
-                    PoY = _cellTo
+                    PoX = _startX
+                    PoY = _startY
                 End If
             End If
 
@@ -83,10 +85,10 @@ Public Class PrintDataGridView
 
                 ' Cells arrive in row order, so a change of RowIndex marks a new row: x returns to
                 ' the row start and y drops by the previous row's height.
-                If _cellPaintIndex = currentCell.RowIndex Then
+                If _lastRowIndex = currentCell.RowIndex Then
                     PoX = PoX + _cellWidth
                 Else
-                    PoX = _cellFrom
+                    PoX = _startX
                     PoY = PoY + _cellHeight
 
                     ' Fit is tested with the previous row's height. The current cell stays
@@ -101,7 +103,7 @@ Public Class PrintDataGridView
 
 
                 Using fillBackBrush As New SolidBrush(currentCell.BackColor)
-                    Dim rect As RectangleF = New RectangleF(CSng(PoX), CSng(PoY), currentCell.Width, currentCell.Height)
+                    Dim rect As RectangleF = New RectangleF(PoX, PoY, currentCell.Width, currentCell.Height)
                     eValue.Graphics.FillRectangle(fillBackBrush, rect)
                     Using borderPen As New Pen(Color.Black, 1)
                         eValue.Graphics.DrawRectangle(borderPen, System.Drawing.Rectangle.Round(rect))
@@ -113,7 +115,7 @@ Public Class PrintDataGridView
 
                 _cellWidth = currentCell.Width
                 _cellHeight = currentCell.Height
-                _cellPaintIndex = currentCell.RowIndex
+                _lastRowIndex = currentCell.RowIndex
                 _currentDataGridViewCellIndex += 1
             End While
 
@@ -136,74 +138,74 @@ Public Class PrintDataGridView
     ''' Builds PrintCell items row by row, skipping hidden columns; headings take RowIndex 0 and
     ''' shift data rows down by one.
     ''' </summary>
-    Private Shared Sub _convertDataGridViewElementsToPrintableElements(ByVal e As DataGridView, ByVal w As Boolean)
+    Private Shared Sub _convertDataGridViewElementsToPrintableElements(ByVal dataGridView As DataGridView, ByVal includeColumnText As Boolean)
 
         _dataGridViewElementCollection.Clear()
 
         Try
-            Dim yy As Integer
-            Dim xx As Integer
-            yy = e.Rows.Count
-            xx = e.Columns.Count
+            Dim rowCount As Integer
+            Dim columnCount As Integer
+            rowCount = dataGridView.Rows.Count
+            columnCount = dataGridView.Columns.Count
             ' The empty new-row placeholder at the end is not printed.
-            If yy > 0 AndAlso e.Rows(yy - 1).IsNewRow Then
-                yy = yy - 1
+            If rowCount > 0 AndAlso dataGridView.Rows(rowCount - 1).IsNewRow Then
+                rowCount = rowCount - 1
             End If
 
-            If w Then
-                For y As Integer = 0 To xx - 1 Step 1
-                    If e.Columns(y).Visible Then
+            If includeColumnText Then
+                For column As Integer = 0 To columnCount - 1 Step 1
+                    If dataGridView.Columns(column).Visible Then
                         Dim cell As New PrintCell
-                        cell.Text = (e.Columns(y).HeaderText)
+                        cell.Text = dataGridView.Columns(column).HeaderText
                         cell.RowIndex = 0
-                        cell.ColumnIndex = y
-                        cell.Font = e.Columns(y).HeaderCell.Style.Font
+                        cell.ColumnIndex = column
+                        cell.Font = dataGridView.Columns(column).HeaderCell.Style.Font
                         cell.BackColor = Color.Orange
-                        cell.Width = e.Columns(y).Width
-                        cell.Height = e.ColumnHeadersHeight
+                        cell.Width = dataGridView.Columns(column).Width
+                        cell.Height = dataGridView.ColumnHeadersHeight
                         _dataGridViewElementCollection.Add(cell)
                     End If
                 Next
             End If
 
-            For x As Integer = 0 To yy - 1 Step 1
-                For z As Integer = 0 To xx - 1 Step 1
-                    If e.Columns(z).Visible Then
+            For row As Integer = 0 To rowCount - 1 Step 1
+                For column As Integer = 0 To columnCount - 1 Step 1
+                    If dataGridView.Columns(column).Visible Then
                         Dim cell As New PrintCell
-                        cell.Text = (e.Rows(x).Cells(z).FormattedValue.ToString)
-                        If w Then
-                            cell.RowIndex = x + 1
+                        cell.Text = dataGridView.Rows(row).Cells(column).FormattedValue.ToString
+                        If includeColumnText Then
+                            cell.RowIndex = row + 1
                         Else
-                            cell.RowIndex = x
+                            cell.RowIndex = row
                         End If
-                        cell.ColumnIndex = z
-                        cell.Font = e.Rows(x).Cells(z).Style.Font
+                        cell.ColumnIndex = column
+                        cell.Font = dataGridView.Rows(row).Cells(column).Style.Font
                         Dim c As Color = Color.Empty
                         ' Colours fall back from the cell style to the row default, then to the
                         ' grid default.
-                        If Color.Empty <> e.Rows(x).Cells(z).Style.BackColor Then
-                            c = e.Rows(x).Cells(z).Style.BackColor
+                        If Color.Empty <> dataGridView.Rows(row).Cells(column).Style.BackColor Then
+                            c = dataGridView.Rows(row).Cells(column).Style.BackColor
                         Else
-                            If Color.Empty <> e.Rows(x).DefaultCellStyle.BackColor Then
-                                c = e.Rows(x).DefaultCellStyle.BackColor
+                            If Color.Empty <> dataGridView.Rows(row).DefaultCellStyle.BackColor Then
+                                c = dataGridView.Rows(row).DefaultCellStyle.BackColor
                             Else
-                                c = e.DefaultCellStyle.BackColor
+                                c = dataGridView.DefaultCellStyle.BackColor
                             End If
                         End If
                         cell.BackColor = c
                         c = Color.Empty
-                        If Color.Empty <> e.Rows(x).Cells(z).Style.ForeColor Then
-                            c = e.Rows(x).Cells(z).Style.ForeColor
+                        If Color.Empty <> dataGridView.Rows(row).Cells(column).Style.ForeColor Then
+                            c = dataGridView.Rows(row).Cells(column).Style.ForeColor
                         Else
-                            If Color.Empty <> e.Rows(x).DefaultCellStyle.ForeColor Then
-                                c = e.Rows(x).DefaultCellStyle.ForeColor
+                            If Color.Empty <> dataGridView.Rows(row).DefaultCellStyle.ForeColor Then
+                                c = dataGridView.Rows(row).DefaultCellStyle.ForeColor
                             Else
-                                c = e.DefaultCellStyle.ForeColor
+                                c = dataGridView.DefaultCellStyle.ForeColor
                             End If
                         End If
                         cell.ForeColor = c
-                        cell.Width = e.Columns(z).Width
-                        cell.Height = e.Rows(x).Height
+                        cell.Width = dataGridView.Columns(column).Width
+                        cell.Height = dataGridView.Rows(row).Height
                         _dataGridViewElementCollection.Add(cell)
                     End If
                 Next
@@ -213,15 +215,6 @@ Public Class PrintDataGridView
         End Try
 
     End Sub
-
-    ''' <summary>
-    ''' Assigns and returns the value, so one line updates both the saved start point and PoX or
-    ''' PoY.
-    ''' </summary>
-    Private Shared Function InlineAssignHelper(Of T)(ByRef e As T, ByVal value As T) As T
-        e = value
-        Return value
-    End Function
 
     ''' <summary>
     ''' Defaults stay where the grid sets nothing, so headings print black.
