@@ -39,7 +39,7 @@ Partial Class Form2_打印单据
         'Button1设计模板
         '
         Me.Button1设计模板.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Button1设计模板.BackgroundImage = CType(ImageResources.DesignButtonBackground(), System.Drawing.Image)
+        Me.Button1设计模板.BackgroundImage = ImageResources.DesignButtonBackground()
         Me.Button1设计模板.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Button1设计模板.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.Button1设计模板.ForeColor = System.Drawing.SystemColors.ControlLightLight
@@ -55,7 +55,7 @@ Partial Class Form2_打印单据
         '
         Me.Panel1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Panel1.BackgroundImage = CType(ImageResources.FormBackground(), System.Drawing.Image)
+        Me.Panel1.BackgroundImage = ImageResources.FormBackground()
         Me.Panel1.Controls.Add(Me.Button1参数中心)
         Me.Panel1.Controls.Add(Me.Button1编辑模板)
         Me.Panel1.Controls.Add(Me.Button1开始打印)
@@ -70,11 +70,11 @@ Partial Class Form2_打印单据
         'Button1编辑模板
         '
         Me.Button1编辑模板.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.Button1编辑模板.BackgroundImage = CType(ImageResources.ButtonBackground(), System.Drawing.Image)
+        Me.Button1编辑模板.BackgroundImage = ImageResources.ButtonBackground()
         Me.Button1编辑模板.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Button1编辑模板.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.Button1编辑模板.ForeColor = System.Drawing.SystemColors.ControlLightLight
-        Me.Button1编辑模板.Image = CType(ImageResources.EditIcon(), System.Drawing.Image)
+        Me.Button1编辑模板.Image = ImageResources.EditIcon()
         Me.Button1编辑模板.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.Button1编辑模板.Location = New System.Drawing.Point(187, 1)
         Me.Button1编辑模板.Name = "Button1编辑模板"
@@ -86,11 +86,11 @@ Partial Class Form2_打印单据
         'Button1开始打印
         '
         Me.Button1开始打印.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.Button1开始打印.BackgroundImage = CType(ImageResources.ButtonBackground(), System.Drawing.Image)
+        Me.Button1开始打印.BackgroundImage = ImageResources.ButtonBackground()
         Me.Button1开始打印.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Button1开始打印.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.Button1开始打印.ForeColor = System.Drawing.SystemColors.ControlLightLight
-        Me.Button1开始打印.Image = CType(ImageResources.PrintIcon(), System.Drawing.Image)
+        Me.Button1开始打印.Image = ImageResources.PrintIcon()
         Me.Button1开始打印.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.Button1开始打印.Location = New System.Drawing.Point(598, 1)
         Me.Button1开始打印.Name = "Button1开始打印"
@@ -102,11 +102,11 @@ Partial Class Form2_打印单据
         'Button1打印预览
         '
         Me.Button1打印预览.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.Button1打印预览.BackgroundImage = CType(ImageResources.ButtonBackground(), System.Drawing.Image)
+        Me.Button1打印预览.BackgroundImage = ImageResources.ButtonBackground()
         Me.Button1打印预览.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Button1打印预览.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.Button1打印预览.ForeColor = System.Drawing.SystemColors.ControlLightLight
-        Me.Button1打印预览.Image = CType(ImageResources.PreviewIcon(), System.Drawing.Image)
+        Me.Button1打印预览.Image = ImageResources.PreviewIcon()
         Me.Button1打印预览.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.Button1打印预览.Location = New System.Drawing.Point(461, 1)
         Me.Button1打印预览.Name = "Button1打印预览"
@@ -118,11 +118,11 @@ Partial Class Form2_打印单据
         'Button1保存模板
         '
         Me.Button1保存模板.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.Button1保存模板.BackgroundImage = CType(ImageResources.ButtonBackground(), System.Drawing.Image)
+        Me.Button1保存模板.BackgroundImage = ImageResources.ButtonBackground()
         Me.Button1保存模板.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Button1保存模板.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.Button1保存模板.ForeColor = System.Drawing.SystemColors.ControlLightLight
-        Me.Button1保存模板.Image = CType(ImageResources.SaveIcon(), System.Drawing.Image)
+        Me.Button1保存模板.Image = ImageResources.SaveIcon()
         Me.Button1保存模板.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.Button1保存模板.Location = New System.Drawing.Point(324, 1)
         Me.Button1保存模板.Name = "Button1保存模板"
@@ -154,7 +154,7 @@ Partial Class Form2_打印单据
         '
         'Button1参数中心
         '
-        Me.Button1参数中心.BackgroundImage = CType(ImageResources.SettingsButtonBackground(), System.Drawing.Image)
+        Me.Button1参数中心.BackgroundImage = ImageResources.SettingsButtonBackground()
         Me.Button1参数中心.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Button1参数中心.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.Button1参数中心.ForeColor = System.Drawing.Color.Maroon
@@ -169,7 +169,7 @@ Partial Class Form2_打印单据
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.BackgroundImage = CType(ImageResources.FormBackground(), System.Drawing.Image)
+        Me.BackgroundImage = ImageResources.FormBackground()
         Me.ClientSize = New System.Drawing.Size(920, 550)
         Me.Controls.Add(Me.Panel4)
         Me.Controls.Add(Me.AxGRDesigner1)

@@ -67,8 +67,7 @@ Public Class Form2_打印单据
                 公司地址 = dt.Rows(0).Item("公司地址").ToString()
                 公司邮编 = dt.Rows(0).Item("公司邮编").ToString()
                 公司电话 = dt.Rows(0).Item("公司电话").ToString()
-                Dim logo As String = dt.Rows(0).Item("公司Logo").ToString()
-                公司Logo = logo
+                公司Logo = dt.Rows(0).Item("公司Logo").ToString()
                 公司资料7 = dt.Rows(0).Item(ProcessMemory.DecryptString(29606)).ToString()
                 公司资料8 = dt.Rows(0).Item(ProcessMemory.DecryptString(29618)).ToString()
                 公司资料9 = dt.Rows(0).Item(ProcessMemory.DecryptString(29630)).ToString()
@@ -283,10 +282,6 @@ Public Class Form2_打印单据
             If (Not mp_report.ParameterByName(ProcessMemory.DecryptString(32388)) Is Nothing) Then
                 mp_report.ParameterByName(ProcessMemory.DecryptString(32416)).AsString = 公司资料15
             End If
-
-            Try
-            Catch ex As Exception
-            End Try
 
             If (Not mp_report.ControlByName(ProcessMemory.DecryptString(32444)) Is Nothing) Then
                 mp_report.ControlByName(ProcessMemory.DecryptString(32474)).AsMemoBox.Text = 优惠后总额
