@@ -47,7 +47,7 @@ Partial Class 程序启动
         Me.HeaderLabel.Font = New System.Drawing.Font("宋体", 15.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.HeaderLabel.ForeColor = System.Drawing.Color.DodgerBlue
         Me.HeaderLabel.Location = New System.Drawing.Point(3, 165)
-        Me.HeaderLabel.Name = "fs"
+        Me.HeaderLabel.Name = "HeaderLabel"
         Me.HeaderLabel.Size = New System.Drawing.Size(147, 20)
         Me.HeaderLabel.TabIndex = 0
         Me.HeaderLabel.Text = "恒源好用发货单打印软件   "
